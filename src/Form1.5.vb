@@ -86,7 +86,7 @@ Partial Public Class Form1
     End Sub
 
     ' Handles all active state change events
-    Private Sub chkActiveState_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkActiveState7.CheckedChanged, chkActiveState6.CheckedChanged, chkActiveState5.CheckedChanged, chkActiveState4.CheckedChanged, chkActiveState3.CheckedChanged, chkActiveState2.CheckedChanged, chkActiveState1.CheckedChanged, chkActiveState0.CheckedChanged, chkGroupActive.CheckedChanged
+    Private Sub chkActiveState_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkActiveState7.CheckedChanged, chkActiveState6.CheckedChanged, chkActiveState5.CheckedChanged, chkActiveState4.CheckedChanged, chkActiveState3.CheckedChanged, chkActiveState2.CheckedChanged, chkActiveState1.CheckedChanged, chkActiveState0.CheckedChanged
         If Not ConnectedGroup Is Nothing Then
             Dim O As Int16 = -1
             If sender.Name = "chkActiveState0" Then
