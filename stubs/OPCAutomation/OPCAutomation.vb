@@ -108,10 +108,11 @@ Namespace OPCAutomation
                     String.Compare(Node, Environment.MachineName, True) <> 0 Then
                 Throw New InvalidOperationException("The node " & Node & " cannot be reached.")
             End If
-            If Not LoadServers().ContainsKey(ProgID) Then
+            Dim Tags As Dictionary(Of String, OPCTag) = Nothing
+            If Not LoadServers().TryGetValue(ProgID, Tags) Then
                 Throw New ArgumentException("There is no OPC server " & ProgID & " on this machine.")
             End If
-            Groups = New OPCGroups(LoadServers()(ProgID))
+            Groups = New OPCGroups(Tags)
         End Sub
 
         Public Sub Disconnect()
