@@ -249,6 +249,9 @@ Partial Public Class Form1
             ' This call is synchronous on the UI thread, so the form waits until the server
             ' answers. Per-item results come back in Errors.
             ConnectedGroup.SyncWrite(iCount, itmHandleClient, itmValue, Errors)
+            If Errors(1) <> 0 Then
+                MsgBox("写数据错误: " & Errors(1), MsgBoxStyle.Exclamation, "数据写入")
+            End If
         Catch Excep As Exception
             MsgBox("写入数值数据异常：" + Excep.Message, MsgBoxStyle.Exclamation, "数据写入")
         End Try

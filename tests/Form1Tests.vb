@@ -202,6 +202,14 @@ Public Class Form1Tests
         Assert.Equal("4, 5, 6", Form.txtValue5.Text)
         Write(1, "-20000")
         Write(5, "1,2,3")
+
+        ' Added to a group that is off, tag 5 reports no array, so the server refuses a single value.
+        Form.butRemoveItems.PerformClick()
+        Form.butRemoveGroup.PerformClick()
+        Form.chkGroupActive.Checked = False
+        Form.butAddGroup.PerformClick()
+        Form.butAddItems.PerformClick()
+        Assert.Equal({"数据写入"}, Write(5, "9"))
     End Sub
 
 End Class
