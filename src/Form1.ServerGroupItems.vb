@@ -153,7 +153,7 @@ Partial Public Class Form1
          butAddItems.Enabled = True
 
          Dim counter As Short
-         For counter = 1 To 8
+         For counter = 1 To NUMITEMS
             OPCItemName(counter).Enabled = True
          Next
          ' Disconnect stays locked while a group exists; removing the group unlocks it again.
@@ -182,7 +182,7 @@ Partial Public Class Form1
             butRemoveItems.Enabled = False
 
             Dim counter As Short
-            For counter = 1 To 8
+            For counter = 1 To NUMITEMS
                OPCItemName(counter).Enabled = False
             Next
 
@@ -295,11 +295,11 @@ Partial Public Class Form1
          Dim NumItemsToRemove As Short = 0
          ' Handles are packed from index 1, e.g. valid slots 2 and 5 give ItemsToRemove(1) and
          ' ItemsToRemove(2) with a count of 2.
-         Dim ItemsToRemove(8) As Integer
+         Dim ItemsToRemove(NUMITEMS) As Integer
          Dim Errors As Array
 
          Dim counter As Short
-         For counter = 1 To 8
+         For counter = 1 To NUMITEMS
             If ItemServerHandles(counter) <> 0 Then
                NumItemsToRemove = NumItemsToRemove + 1
                ItemsToRemove(NumItemsToRemove) = ItemServerHandles(counter)
@@ -321,7 +321,7 @@ Partial Public Class Form1
          ' Handles and controls are reset even when Remove throws, so the form returns to the
          ' add-items state.
          Dim counter As Short
-         For counter = 1 To 8
+         For counter = 1 To NUMITEMS
             ItemServerHandles(counter) = 0
             OPCItemValueToWrite(counter).Enabled = False
             OPCItemWriteButton(counter).Enabled = False
@@ -332,7 +332,7 @@ Partial Public Class Form1
          butRemoveGroup.Enabled = True
          butRemoveItems.Enabled = False
 
-         For counter = 1 To 8
+         For counter = 1 To NUMITEMS
             OPCItemName(counter).Enabled = True
             OPCItemIsArray(counter) = 0
          Next

@@ -38,25 +38,25 @@ Partial Public Class Form1
                 ' CanonDT codes must match the element type of AnArray created by the caller.
                 ' Otherwise storing the converted value throws and the Catch reports it.
                 Select Case CanonDT
-                    Case 17 '字节
+                    Case CanonicalDataTypes.CanonDtByte '字节
                         AnArray(i) = Convert.ToByte(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 16
+                    Case CanonicalDataTypes.CanonDtChar
                         AnArray(i) = Convert.ToSByte(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 18
+                    Case CanonicalDataTypes.CanonDtWord
                         AnArray(i) = Convert.ToUInt16(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 2
+                    Case CanonicalDataTypes.CanonDtShort
                         AnArray(i) = Convert.ToInt16(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 19
+                    Case CanonicalDataTypes.CanonDtDWord
                         AnArray(i) = Convert.ToUInt32(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 3
+                    Case CanonicalDataTypes.CanonDtLong
                         AnArray(i) = Convert.ToInt32(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 4
+                    Case CanonicalDataTypes.CanonDtFloat
                         AnArray(i) = Convert.ToSingle(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 5
+                    Case CanonicalDataTypes.CanonDtDouble
                         AnArray(i) = Convert.ToDouble(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 11
+                    Case CanonicalDataTypes.CanonDtBool
                         AnArray(i) = Convert.ToBoolean(Mid(wrTxt, iPos, NewPos - iPos))
-                    Case 8 '字符串
+                    Case CanonicalDataTypes.CanonDtString '字符串
                         AnArray(i) = Convert.ToString(Mid(wrTxt, iPos, NewPos - iPos))
                     Case Else
                         MsgBox("写入数值数据类型错误！", MsgBoxStyle.Exclamation, "数组装载")
@@ -127,7 +127,7 @@ Partial Public Class Form1
             End If
 
             Select Case DT
-                Case 17
+                Case CanonicalDataTypes.CanonDtByte
                     ' A count above zero means the text is parsed as that many comma-separated
                     ' values. Zero or less means one scalar value.
                     If OPCItemIsArray(iIndex) > 0 Then '数组
@@ -142,7 +142,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToByte(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 16
+                Case CanonicalDataTypes.CanonDtChar
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(SByte), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then  '加载数组
@@ -153,7 +153,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToSByte(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 18
+                Case CanonicalDataTypes.CanonDtWord
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(UInt16), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then   '加载数组
@@ -164,7 +164,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToUInt16(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 2
+                Case CanonicalDataTypes.CanonDtShort
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(Int16), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then  '加载数组
@@ -175,7 +175,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToInt16(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 19
+                Case CanonicalDataTypes.CanonDtDWord
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(UInt32), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then  '加载数组
@@ -186,7 +186,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToUInt32(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 3
+                Case CanonicalDataTypes.CanonDtLong
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(Int32), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then  '加载数组
@@ -197,7 +197,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToInt32(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 4
+                Case CanonicalDataTypes.CanonDtFloat
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(Single), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then  '加载数组
@@ -208,7 +208,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToSingle(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 5
+                Case CanonicalDataTypes.CanonDtDouble
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(Double), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then  '加载数组
@@ -219,7 +219,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToDouble(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 11
+                Case CanonicalDataTypes.CanonDtBool
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(Boolean), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then  '加载数组
@@ -230,7 +230,7 @@ Partial Public Class Form1
                         itmValue(1) = Convert.ToBoolean(OPCItemValueToWrite(iIndex).Text)
                     End If
 
-                Case 8
+                Case CanonicalDataTypes.CanonDtString
                     If OPCItemIsArray(iIndex) > 0 Then '数组
                         Value = Array.CreateInstance(GetType(String), OPCItemIsArray(iIndex))
                         If (LoadArray(Value, DT, OPCItemValueToWrite(iIndex).Text) = False) Then  '加载数组
