@@ -11,25 +11,25 @@ Partial Public Class Form1
         ' Handles reading data
         If Not ConnectedGroup Is Nothing Then
             ' determine the item sender
-            Dim O As Int16 = -1
+            Dim iIndex As Int16 = -1
             ' Each button maps to slot N+1 because the handle, value, quality and state arrays are
             ' 1-based, so butSyncRead0 uses slot 1 and butSyncRead7 uses slot 8.
             If sender.Name = "butSyncRead0" Then
-                O = 1
+                iIndex = 1
             ElseIf sender.Name = "butSyncRead1" Then
-                O = 2
+                iIndex = 2
             ElseIf sender.Name = "butSyncRead2" Then
-                O = 3
+                iIndex = 3
             ElseIf sender.Name = "butSyncRead3" Then
-                O = 4
+                iIndex = 4
             ElseIf sender.Name = "butSyncRead4" Then
-                O = 5
+                iIndex = 5
             ElseIf sender.Name = "butSyncRead5" Then
-                O = 6
+                iIndex = 6
             ElseIf sender.Name = "butSyncRead6" Then
-                O = 7
+                iIndex = 7
             ElseIf sender.Name = "butSyncRead7" Then
-                O = 8
+                iIndex = 8
             End If
             Try
 
@@ -41,7 +41,7 @@ Partial Public Class Form1
                 Dim NumItems As Int16
 
                 NumItems = 1
-                ReadItemList(1) = ItemServerHandles(O)
+                ReadItemList(1) = ItemServerHandles(iIndex)
 
                 ConnectedGroup.SyncRead( _
                     OPCAutomation.OPCDataSource.OPCDevice, _
@@ -61,7 +61,7 @@ Partial Public Class Form1
                         Dim Str As String
                         Dim Ind As Int32
                         arr = ItemValues(1)
-                        OPCItemValue(O).Text = ""
+                        OPCItemValue(iIndex).Text = ""
                         For Ind = arr.GetLowerBound(0) To arr.GetUpperBound(0)
                             ' The last element gets no trailing separator.
                             If Ind = arr.GetUpperBound(0) Then
@@ -69,11 +69,11 @@ Partial Public Class Form1
                             Else
                                 Str = ", "
                             End If
-                            OPCItemValue(O).Text = OPCItemValue(O).Text & arr(Ind) & Str
+                            OPCItemValue(iIndex).Text = OPCItemValue(iIndex).Text & arr(Ind) & Str
                         Next
                     Else
                         ' Item value (a) is a single value, add value to text box
-                        OPCItemValue(O).Text = ItemValues(1)
+                        OPCItemValue(iIndex).Text = ItemValues(1)
                     End If
                 Else
                     MsgBox("读数据错误: " & Errors(1), MsgBoxStyle.Exclamation, "数据读取")
@@ -88,23 +88,23 @@ Partial Public Class Form1
     ' Handles all active state change events
     Private Sub chkActiveState_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkActiveState7.CheckedChanged, chkActiveState6.CheckedChanged, chkActiveState5.CheckedChanged, chkActiveState4.CheckedChanged, chkActiveState3.CheckedChanged, chkActiveState2.CheckedChanged, chkActiveState1.CheckedChanged, chkActiveState0.CheckedChanged
         If Not ConnectedGroup Is Nothing Then
-            Dim O As Int16 = -1
+            Dim iIndex As Int16 = -1
             If sender.Name = "chkActiveState0" Then
-                O = 1
+                iIndex = 1
             ElseIf sender.Name = "chkActiveState1" Then
-                O = 2
+                iIndex = 2
             ElseIf sender.Name = "chkActiveState2" Then
-                O = 3
+                iIndex = 3
             ElseIf sender.Name = "chkActiveState3" Then
-                O = 4
+                iIndex = 4
             ElseIf sender.Name = "chkActiveState4" Then
-                O = 5
+                iIndex = 5
             ElseIf sender.Name = "chkActiveState5" Then
-                O = 6
+                iIndex = 6
             ElseIf sender.Name = "chkActiveState6" Then
-                O = 7
+                iIndex = 7
             ElseIf sender.Name = "chkActiveState7" Then
-                O = 8
+                iIndex = 8
             End If
             Dim NumItems As Int16
             Dim Errors As Array
@@ -116,10 +116,10 @@ Partial Public Class Form1
 
                 ' CheckState converts to Boolean as non-zero, so Unchecked gives False and both
                 ' Checked and Indeterminate give True.
-                bActive = OPCItemActiveState(O).CheckState
+                bActive = OPCItemActiveState(iIndex).CheckState
 
                 ' The server handle, not the client slot, identifies the item to the server.
-                ChangeItemList(1) = ItemServerHandles(O)
+                ChangeItemList(1) = ItemServerHandles(iIndex)
 
                 ConnectedGroup.OPCItems.SetActive( _
                     NumItems, _

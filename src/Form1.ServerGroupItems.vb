@@ -16,7 +16,7 @@ Partial Public Class Form1
 
    Private WithEvents ConnectedGroup As OPCGroup
 
-   Private Sub SimpleOPCInterface_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+   Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
       LoadOPCServers()
 
       OPCItemName(1) = txtTagName0 : OPCItemName(2) = txtTagName1
@@ -80,7 +80,7 @@ Partial Public Class Form1
       End Try
    End Sub
 
-   Private Sub AvailableOPCServerList_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstOPCServer.SelectedIndexChanged
+   Private Sub lstOPCServer_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstOPCServer.SelectedIndexChanged
       txtServerName.Text = lstOPCServer.Text
    End Sub
 
@@ -247,7 +247,7 @@ Partial Public Class Form1
          ConnectedGroup.OPCItems.DefaultIsActive = True                                          '激活  Item
          ConnectedGroup.OPCItems.AddItems(NumItems, OPCItemIDs, ClientHandles, ItemServerHandles, Errors)
 
-         Dim ValidItemCount As Boolean = False '是否有 Valid Item 
+         Dim HasValidItem As Boolean = False '是否有 Valid Item 
          Dim ErrorCounter As Short
 
          For counter = 1 To 8
@@ -257,7 +257,7 @@ Partial Public Class Form1
                OPCItemWriteButton(counter).Enabled = True
                OPCItemActiveState(counter).Enabled = True
                OPCItemSyncReadButton(counter).Enabled = True
-               ValidItemCount = True
+               HasValidItem = True
                OPCItemValue(counter).Enabled = True
             Else
                ' A zero server handle marks a failed slot so Remove skips it.
@@ -272,7 +272,7 @@ Partial Public Class Form1
          Next
          ' One successful item is enough to lock the names; failed slots can only be retried after
          ' removing all items.
-         If ValidItemCount = True Then
+         If HasValidItem = True Then
             butAddItems.Enabled = False
             For ErrorCounter = 1 To 8
                OPCItemName(ErrorCounter).Enabled = False

@@ -82,7 +82,7 @@ Partial Public Class Form1
 
         Dim iIndex As Short
         ' Only element 1 is filled because iCount is 1. Element 0 stays unused.
-        Dim itmHandleClient(1) As Integer
+        Dim itmHandleServer(1) As Integer
         Dim itmValue(1) As Object
         Dim oItem As OPCItem
         Dim iCount As Short
@@ -115,9 +115,8 @@ Partial Public Class Form1
 
         Try
             iCount = 1
-            ' SyncWrite takes server handles, so the server handle goes into this array despite
-            ' its name.
-            itmHandleClient(1) = CInt(ItemServerHandles(iIndex))
+            ' SyncWrite takes server handles, not client handles.
+            itmHandleServer(1) = CInt(ItemServerHandles(iIndex))
             oItem = ConnectedGroup.OPCItems.GetOPCItem(CInt(ItemServerHandles(iIndex)))
             DT = oItem.CanonicalDataType
             ' The 8192 bit marks an array type. Only the element type is kept here; whether to
@@ -248,7 +247,7 @@ Partial Public Class Form1
 
             ' This call is synchronous on the UI thread, so the form waits until the server
             ' answers. Per-item results come back in Errors.
-            ConnectedGroup.SyncWrite(iCount, itmHandleClient, itmValue, Errors)
+            ConnectedGroup.SyncWrite(iCount, itmHandleServer, itmValue, Errors)
             If Errors(1) <> 0 Then
                 MsgBox("写数据错误: " & Errors(1), MsgBoxStyle.Exclamation, "数据写入")
             End If
