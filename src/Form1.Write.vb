@@ -57,7 +57,7 @@ Partial Public Class Form1
                     Case CanonicalDataTypes.CanonDtBool
                         AnArray(i) = Convert.ToBoolean(Mid(wrTxt, iPos, NewPos - iPos))
                     Case CanonicalDataTypes.CanonDtString '字符串
-                        AnArray(i) = Convert.ToString(Mid(wrTxt, iPos, NewPos - iPos))
+                        AnArray(i) = Mid(wrTxt, iPos, NewPos - iPos)
                     Case Else
                         MsgBox("写入数值数据类型错误！", MsgBoxStyle.Exclamation, "数组装载")
                         LoadArray = False
@@ -116,8 +116,8 @@ Partial Public Class Form1
         Try
             iCount = 1
             ' SyncWrite takes server handles, not client handles.
-            itmHandleServer(1) = CInt(ItemServerHandles(iIndex))
-            oItem = ConnectedGroup.OPCItems.GetOPCItem(CInt(ItemServerHandles(iIndex)))
+            itmHandleServer(1) = ItemServerHandles(iIndex)
+            oItem = ConnectedGroup.OPCItems.GetOPCItem(ItemServerHandles(iIndex))
             DT = oItem.CanonicalDataType
             ' The 8192 bit marks an array type. Only the element type is kept here; whether to
             ' build an array is decided by OPCItemIsArray, not by this bit.
@@ -237,7 +237,7 @@ Partial Public Class Form1
                         End If
                         itmValue(1) = Value
                     Else
-                        itmValue(1) = Convert.ToString(OPCItemValueToWrite(iIndex).Text)
+                        itmValue(1) = OPCItemValueToWrite(iIndex).Text
                     End If
                 ' Any tag type not listed here is refused before any write is attempted.
                 Case Else
